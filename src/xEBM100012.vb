@@ -49,7 +49,7 @@ Partial Public Class xEBM100012
     End Sub
 
     Private Sub PermisosPuestoBarButtonItem_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
-        PerformOption("PermisosGruposBarButtonItem_ItemClick", "xESC150011")
+        PerformOption("PermisosPuestoBarButtonItem_ItemClick", "xESC150011")
     End Sub
 
 #End Region

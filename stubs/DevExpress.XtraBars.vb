@@ -1,0 +1,42 @@
+' Stand-in for DevExpress XtraBars, which no registry serves: the bar items that the menu uses,
+' drawn as plain Windows Forms tool strip items.
+Namespace Global.DevExpress.XtraBars
+    Public Class ItemClickEventArgs
+        Inherits EventArgs
+    End Class
+
+    Public Delegate Sub ItemClickEventHandler(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+
+    Public Class BarButtonItem
+        Inherits ToolStripButton
+
+        Public Event ItemClick As ItemClickEventHandler
+
+        Public Property Caption As String
+            Get
+                Return Me.Text
+            End Get
+            Set(ByVal value As String)
+                Me.Text = value
+            End Set
+        End Property
+
+        Protected Overrides Sub OnClick(ByVal e As EventArgs)
+            MyBase.OnClick(e)
+            RaiseEvent ItemClick(Me, New ItemClickEventArgs)
+        End Sub
+    End Class
+
+    Public Class BarStaticItem
+        Inherits ToolStripStatusLabel
+
+        Public Property Caption As String
+            Get
+                Return Me.Text
+            End Get
+            Set(ByVal value As String)
+                Me.Text = value
+            End Set
+        End Property
+    End Class
+End Namespace
