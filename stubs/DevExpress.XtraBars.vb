@@ -7,10 +7,8 @@ Namespace Global.DevExpress.XtraBars
 
     Public Delegate Sub ItemClickEventHandler(ByVal sender As Object, ByVal e As ItemClickEventArgs)
 
-    Public Class BarButtonItem
+    Public Class BarItem
         Inherits ToolStripButton
-
-        Public Event ItemClick As ItemClickEventHandler
 
         Public Property Caption As String
             Get
@@ -20,6 +18,12 @@ Namespace Global.DevExpress.XtraBars
                 Me.Text = value
             End Set
         End Property
+    End Class
+
+    Public Class BarButtonItem
+        Inherits BarItem
+
+        Public Event ItemClick As ItemClickEventHandler
 
         Protected Overrides Sub OnClick(ByVal e As EventArgs)
             MyBase.OnClick(e)
@@ -28,15 +32,6 @@ Namespace Global.DevExpress.XtraBars
     End Class
 
     Public Class BarStaticItem
-        Inherits ToolStripStatusLabel
-
-        Public Property Caption As String
-            Get
-                Return Me.Text
-            End Get
-            Set(ByVal value As String)
-                Me.Text = value
-            End Set
-        End Property
+        Inherits BarItem
     End Class
 End Namespace
