@@ -160,8 +160,9 @@ Partial Public Class xEBM100012
             Dim cl As New LORVAVEX.MINETRA.CoreFoundation.Estuder.BusinessLayer.CLS_ClientConfiguration
             ' Null and empty both count as unconfigured.
             If String.IsNullOrEmpty(cl.GetConfig.ClientName) Then
-                Dim fm As New LORVAVEX.MINETRA.WinForms.Estuder.Forms.xESC320010
-                fm.ShowDialog()
+                Using fm As New LORVAVEX.MINETRA.WinForms.Estuder.Forms.xESC320010
+                    fm.ShowDialog()
+                End Using
             End If
         Catch ex As Exception
             Throw ex

@@ -36,14 +36,17 @@ Public Class xEBM100012Tests
 
     <Fact>
     Public Sub FirstStartStoresNameFromWizard()
+        Dim wizard As xESC320010
         Using OnDialog(Of xESC320010)(
             Sub(w)
+                wizard = w
                 w.ClientNameTextBox.Text = "New client"
                 w.FinishButton.PerformClick()
             End Sub)
             StartMenu("").Dispose()
         End Using
         Assert.Equal("New client", New CLS_ClientConfiguration().GetConfig().ClientName)
+        Assert.True(wizard.IsDisposed)
     End Sub
 
     <Fact>
